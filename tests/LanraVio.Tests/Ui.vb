@@ -1,0 +1,92 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+Imports System.Runtime.InteropServices
+
+''' <summary>
+''' Runs test bodies on one STA thread, the way the program runs on its own UI thread: the
+''' default form instances of My.Forms belong to the thread that made them. Modal boxes that come
+''' up are answered by a Windows Forms timer on that thread.
+''' </summary>
+Public Module Ui
+    Private ReadOnly Jobs As New BlockingCollection(Of Action)
+    ''' <summary>The test output folder, which holds LanraVio.exe and the files shipped beside it.</summary>
+    Public ReadOnly AppDir As String = AppDomain.CurrentDomain.BaseDirectory
+    Private ReadOnly Worker As Thread = StartWorker()
+
+    <DllImport("__Internal", EntryPoint:="mono_runtime_set_main_args")>
+    Private Function SetMainArgs(argc As Integer, argv As String()) As Integer
+    End Function
+
+
+    Private Function StartWorker() As Thread
+        ' Application.StartupPath is the folder of the command line's first word: make it the
+        ' program's own, and work in it, as when LanraVio.exe is started from its output folder.
+        SetMainArgs(1, {IO.Path.Combine(AppDir, "LanraVio.exe")})
+        Environment.CurrentDirectory = AppDir
+        Dim t As New Thread(Sub()
+                                For Each job In Jobs.GetConsumingEnumerable()
+                                    job()
+                                Next
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        Return t
+    End Function
+
+    ''' <summary>Runs body on the UI thread and rethrows what it throws.</summary>
+    Public Sub OnUi(body As Action)
+        Dim err As Exception = Nothing
+        Using done As New ManualResetEventSlim()
+            Jobs.Add(Sub()
+                         Try
+                             body()
+                             Application.DoEvents()
+                         Catch ex As Exception
+                             err = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            If Not done.Wait(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("UI thread did not finish")
+        End Using
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ''' <summary>
+    ''' Runs body while each modal box that opens gets the reply in turn (the last reply repeats).
+    ''' A file or folder dialog first gets the path given. Returns the texts the boxes showed.
+    ''' </summary>
+    Public Function Answering(body As Action, path As String, ParamArray replies() As DialogResult) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If Not f.Modal OrElse Not f.Visible Then Continue For
+                                    Dim owner = Field(f, "owner")
+                                    If TypeOf owner Is FileDialog Then DirectCast(owner, FileDialog).FileName = path
+                                    If TypeOf owner Is FolderBrowserDialog Then DirectCast(owner, FolderBrowserDialog).SelectedPath = path
+                                    seen.Add(If(Field(f, "msgbox_text"), String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text).Prepend(f.Text))).ToString())
+                                    f.DialogResult = replies(Math.Min(seen.Count, replies.Length) - 1)
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            body()
+        Finally
+            tm.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    Private Function Field(o As Object, name As String) As Object
+        Dim t = o.GetType()
+        Do While t IsNot Nothing
+            Dim fi = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+            If fi IsNot Nothing Then Return fi.GetValue(o)
+            t = t.BaseType
+        Loop
+        Return Nothing
+    End Function
+End Module
