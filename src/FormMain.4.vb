@@ -50,8 +50,8 @@ Partial Public Class FormMain
                 ' becomes "a_tsmp.b.png". With no dot, vstrSampleFile stays Nothing and no sample
                 ' name is built.
                 If vintDotPos > 0 Then vstrSampleFile = lblBaseFile.Text.Substring(0, vintDotPos - 1) & "_tsmp" & lblBaseFile.Text.Substring(vintDotPos - 1)
-                vstrBaseFilePath = Application.StartupPath & "\_parts\000BaseFile\" & lblBaseFile.Text
-                vstrSampleFilePath = Application.StartupPath & "\_parts\000BaseFile\" & vstrSampleFile
+                vstrBaseFilePath = IO.Path.Combine(Application.StartupPath, "_parts", "000BaseFile", lblBaseFile.Text)
+                vstrSampleFilePath = IO.Path.Combine(Application.StartupPath, "_parts", "000BaseFile", vstrSampleFile)
 
                 ' This is replaced before loading, so the preceding part's picture is not the
                 ' starting point. Clone keeps the shown image a separate object from ErrorImage.

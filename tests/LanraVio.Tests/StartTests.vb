@@ -2,9 +2,9 @@ Public Class StartTests
     <Fact>
     Public Sub MainWindowOpensWithTitleAndVersionDialog()
         OnUi(Sub()
-                 Dim main = LanraVio.My.MyProject.Forms.FormMain
-                 main.Show()
-                 Application.DoEvents()
+                 Dim main = OpenMain()
+                 Assert.True(main.Visible)
+                 Assert.Same(main, LanraVio.My.MyProject.Forms.FormMain)
                  Assert.Equal(LanraVio.My.MyProject.Application.Info.Title, main.Text)
                  Dim seen = Answering(Sub() main.MenusHelpVerinfo.PerformClick(), Nothing, DialogResult.OK)
                  Assert.Single(seen)

@@ -55,20 +55,29 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs body while each modal box that opens gets the reply in turn (the last reply repeats).
-    ''' A file or folder dialog first gets the path given. Returns the texts the boxes showed.
+    ''' Runs body while each modal box that opens gets the reply in turn (the last reply repeats):
+    ''' a DialogResult, or an Action(Of Form) that works the box and closes it. A file or folder
+    ''' dialog first gets the path given. Returns the texts the boxes showed.
     ''' </summary>
-    Public Function Answering(body As Action, path As String, ParamArray replies() As DialogResult) As List(Of String)
+    Public Function Answering(body As Action, path As String, ParamArray replies() As Object) As List(Of String)
         Dim seen As New List(Of String)
+        Dim handled As New HashSet(Of Form)
+        Dim err As Exception = Nothing
         Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                    If Not f.Modal OrElse Not f.Visible Then Continue For
+                                    If Not f.Modal OrElse Not f.Visible OrElse Not handled.Add(f) Then Continue For
                                     Dim owner = Field(f, "owner")
                                     If TypeOf owner Is FileDialog Then DirectCast(owner, FileDialog).FileName = path
                                     If TypeOf owner Is FolderBrowserDialog Then DirectCast(owner, FolderBrowserDialog).SelectedPath = path
                                     seen.Add(If(Field(f, "msgbox_text"), String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text).Prepend(f.Text))).ToString())
-                                    f.DialogResult = replies(Math.Min(seen.Count, replies.Length) - 1)
+                                    Dim reply = replies(Math.Min(seen.Count, replies.Length) - 1)
+                                    Try
+                                        If TypeOf reply Is Action(Of Form) Then DirectCast(reply, Action(Of Form))(f) Else f.DialogResult = CType(reply, DialogResult)
+                                    Catch ex As Exception
+                                        err = ex
+                                        f.DialogResult = DialogResult.Cancel
+                                    End Try
                                 Next
                             End Sub
         tm.Start()
@@ -77,7 +86,23 @@ Public Module Ui
         Finally
             tm.Dispose()
         End Try
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
         Return seen
+    End Function
+
+    Private Main As LanraVio.FormMain
+
+    ''' <summary>
+    ''' Closes the main window left by an earlier test (answering its question, which saves the
+    ''' settings), drops the settings file, and shows a new default instance from the data in the
+    ''' working folder. Returns the texts of the boxes its start showed.
+    ''' </summary>
+    Public Function OpenMain(Optional ByRef seen As List(Of String) = Nothing) As LanraVio.FormMain
+        If Main IsNot Nothing AndAlso Not Main.IsDisposed Then Answering(Sub() Main.Close(), Nothing, DialogResult.OK)
+        IO.File.Delete(IO.Path.Combine(AppDir, "XMLDB", "AppSetting.xml"))
+        Main = LanraVio.My.MyProject.Forms.FormMain
+        seen = Answering(Sub() Main.Show(), Nothing, DialogResult.OK)
+        Return Main
     End Function
 
     Private Function Field(o As Object, name As String) As Object
