@@ -143,7 +143,7 @@ Partial Public Class FormMain
 
     '★サブルーチン
     Private Sub subAdoTableCrt()
-        ' fa and fa_xsd are reassigned for each of the four tables.
+        ' fa and fa_xsd are reassigned for each of the four tables, each pair closed after its table is read.
         Dim fa As StreamReader = Nothing
         Dim fa_xsd As StreamReader = Nothing
         Try
@@ -161,6 +161,7 @@ Partial Public Class FormMain
             madoTbl = Nothing
             fa = New StreamReader("XMLDB\GouCategory.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("GouCategory").ReadXml(fa)
+            fa_xsd.Dispose() : fa.Dispose()
             '-----------------------------------------------------------------------       データセットにテーブル データ取り込み[感動車両カテゴリー]
             fa_xsd = New StreamReader("XMLDB\CarCategory.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("CarCategory")
@@ -170,6 +171,7 @@ Partial Public Class FormMain
             madoTbl = Nothing
             fa = New StreamReader("XMLDB\CarCategory.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("CarCategory").ReadXml(fa)
+            fa_xsd.Dispose() : fa.Dispose()
             '-----------------------------------------------------------------------       データセットにテーブル データ取り込み[部品位置]
             fa_xsd = New StreamReader("XMLDB\Parts.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("Parts")
@@ -179,6 +181,7 @@ Partial Public Class FormMain
             madoTbl = Nothing
             fa = New StreamReader("XMLDB\Parts.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("Parts").ReadXml(fa)
+            fa_xsd.Dispose() : fa.Dispose()
             '----------------------------------------------------------------------------       データセットにテーブル データ取り込み[サブ部品位置]
             fa_xsd = New StreamReader("XMLDB\SubParts.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("SubParts")

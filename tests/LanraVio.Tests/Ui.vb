@@ -3,6 +3,8 @@ Imports System.Reflection
 Imports System.Threading
 Imports System.Runtime.InteropServices
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs test bodies on one STA thread, the way the program runs on its own UI thread: the
 ''' default form instances of My.Forms belong to the thread that made them. Modal boxes that come
@@ -12,18 +14,23 @@ Public Module Ui
     Private ReadOnly Jobs As New BlockingCollection(Of Action)
     ''' <summary>The test output folder, which holds LanraVio.exe and the files shipped beside it.</summary>
     Public ReadOnly AppDir As String = AppDomain.CurrentDomain.BaseDirectory
+    ''' <summary>The checkout, five levels above: tests/LanraVio.Tests/bin/Debug/net48.</summary>
+    Public ReadOnly RepoDir As String = IO.Path.GetFullPath(IO.Path.Combine(AppDir, "..", "..", "..", "..", ".."))
     Private ReadOnly Worker As Thread = StartWorker()
 
     <DllImport("__Internal", EntryPoint:="mono_runtime_set_main_args")>
     Private Function SetMainArgs(argc As Integer, argv As String()) As Integer
     End Function
 
-
     Private Function StartWorker() As Thread
         ' Application.StartupPath is the folder of the command line's first word: make it the
         ' program's own, and work in it, as when LanraVio.exe is started from its output folder.
         SetMainArgs(1, {IO.Path.Combine(AppDir, "LanraVio.exe")})
         Environment.CurrentDirectory = AppDir
+        ' A run that failed may have left the database changed: start from the shipped one.
+        For Each f In IO.Directory.GetFiles(IO.Path.Combine(RepoDir, "src", "XMLDB"))
+            IO.File.Copy(f, IO.Path.Combine(AppDir, "XMLDB", IO.Path.GetFileName(f)), True)
+        Next
         Dim t As New Thread(Sub()
                                 For Each job In Jobs.GetConsumingEnumerable()
                                     job()
@@ -35,24 +42,44 @@ Public Module Ui
         Return t
     End Function
 
-    ''' <summary>Runs body on the UI thread and rethrows what it throws.</summary>
+    ''' <summary>
+    ''' Runs body on the UI thread and rethrows what it throws. A modal box that nothing answers
+    ''' within 10 seconds is closed and fails the test, so later tests still run.
+    ''' </summary>
     Public Sub OnUi(body As Action)
         Dim err As Exception = Nothing
         Using done As New ManualResetEventSlim()
             Jobs.Add(Sub()
+                         Dim since As New Dictionary(Of Form, Date)
+                         Dim watchdog As New System.Windows.Forms.Timer With {.Interval = 1000}
+                         AddHandler watchdog.Tick, Sub()
+                                                       For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                                           If Not since.ContainsKey(f) Then since(f) = Date.Now
+                                                           If Date.Now - since(f) < TimeSpan.FromSeconds(10) Then Continue For
+                                                           err = New Exception("Unanswered box: " & BoxText(f))
+                                                           f.DialogResult = DialogResult.Cancel
+                                                       Next
+                                                   End Sub
+                         watchdog.Start()
                          Try
                              body()
                              Application.DoEvents()
                          Catch ex As Exception
-                             err = ex
+                             If err Is Nothing Then err = ex
                          Finally
+                             watchdog.Dispose()
                              done.Set()
                          End Try
                      End Sub)
-            If Not done.Wait(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("UI thread did not finish")
+            If Not done.Wait(TimeSpan.FromSeconds(90)) Then Throw New TimeoutException("UI thread did not finish")
         End Using
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
+
+    ''' <summary>The message of a message box, else the texts of a form and its controls.</summary>
+    Private Function BoxText(f As Form) As String
+        Return If(Field(f, "msgbox_text"), String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text).Prepend(f.Text))).ToString()
+    End Function
 
     ''' <summary>
     ''' Runs body while each modal box that opens gets the reply in turn (the last reply repeats):
@@ -70,7 +97,7 @@ Public Module Ui
                                     Dim owner = Field(f, "owner")
                                     If TypeOf owner Is FileDialog Then DirectCast(owner, FileDialog).FileName = path
                                     If TypeOf owner Is FolderBrowserDialog Then DirectCast(owner, FolderBrowserDialog).SelectedPath = path
-                                    seen.Add(If(Field(f, "msgbox_text"), String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text).Prepend(f.Text))).ToString())
+                                    seen.Add(BoxText(f))
                                     Dim reply = replies(Math.Min(seen.Count, replies.Length) - 1)
                                     Try
                                         If TypeOf reply Is Action(Of Form) Then DirectCast(reply, Action(Of Form))(f) Else f.DialogResult = CType(reply, DialogResult)
