@@ -84,7 +84,8 @@ Public Module Ui
     ''' <summary>
     ''' Runs body while each modal box that opens gets the reply in turn (the last reply repeats):
     ''' a DialogResult, or an Action(Of Form) that works the box and closes it. A file or folder
-    ''' dialog first gets the path given. Returns the texts the boxes showed.
+    ''' dialog first gets the path given, and OK on a file dialog presses its button. Returns the
+    ''' texts the boxes showed (the folder a file dialog opened in).
     ''' </summary>
     Public Function Answering(body As Action, path As String, ParamArray replies() As Object) As List(Of String)
         Dim seen As New List(Of String)
@@ -94,17 +95,26 @@ Public Module Ui
         AddHandler tm.Tick, Sub()
                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                     If Not f.Modal OrElse Not f.Visible OrElse Not handled.Add(f) Then Continue For
-                                    Dim owner = Field(f, "owner")
-                                    If TypeOf owner Is FileDialog Then DirectCast(owner, FileDialog).FileName = path
-                                    If TypeOf owner Is FolderBrowserDialog Then DirectCast(owner, FolderBrowserDialog).SelectedPath = path
-                                    seen.Add(BoxText(f))
+                                    Dim dialog = DialogOf(f)
+                                    If TypeOf dialog Is FileDialog Then DirectCast(Field(dialog, "fileNameComboBox"), ComboBox).Text = path
+                                    If TypeOf dialog Is FolderBrowserDialog Then DirectCast(dialog, FolderBrowserDialog).SelectedPath = path
+                                    seen.Add(If(TypeOf dialog Is FileDialog, DirectCast(dialog, FileDialog).InitialDirectory, BoxText(f)))
                                     Dim reply = replies(Math.Min(seen.Count, replies.Length) - 1)
-                                    Try
-                                        If TypeOf reply Is Action(Of Form) Then DirectCast(reply, Action(Of Form))(f) Else f.DialogResult = CType(reply, DialogResult)
-                                    Catch ex As Exception
-                                        err = ex
-                                        f.DialogResult = DialogResult.Cancel
-                                    End Try
+                                    ' Posted to the box's own loop, so the boxes it opens in turn get answered too.
+                                    f.BeginInvoke(Sub()
+                                                      Try
+                                                          If TypeOf reply Is Action(Of Form) Then
+                                                              DirectCast(reply, Action(Of Form))(f)
+                                                          ElseIf TypeOf dialog Is FileDialog AndAlso CType(reply, DialogResult) = DialogResult.OK Then
+                                                              DirectCast(Field(dialog, "openSaveButton"), Button).PerformClick()
+                                                          Else
+                                                              f.DialogResult = CType(reply, DialogResult)
+                                                          End If
+                                                      Catch ex As Exception
+                                                          err = ex
+                                                          f.Close()
+                                                      End Try
+                                                  End Sub)
                                 Next
                             End Sub
         tm.Start()
@@ -117,18 +127,75 @@ Public Module Ui
         Return seen
     End Function
 
+    ''' <summary>The file or folder dialog behind a modal form, if it is one.</summary>
+    Public Function DialogOf(f As Form) As CommonDialog
+        Return TryCast(Field(f, "owner"), CommonDialog)
+    End Function
+
+    ''' <summary>Raises a control's event through its protected On... method, as the window system does.</summary>
+    Public Sub Raise(c As Control, method As String, args As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
+    End Sub
+
+    ''' <summary>Drags a file onto a drop label and lets it go there, as Explorer does.</summary>
+    Public Sub Drop(target As Control, file As String)
+        Assert.True(target.AllowDrop, target.Name)
+        Dim args As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
+        Raise(target, "OnDragEnter", args)
+        Assert.Equal(DragDropEffects.Copy, args.Effect)
+        Raise(target, "OnDragDrop", args)
+    End Sub
+
+    ''' <summary>Presses a shortcut key on a form (a key-down message to its window).</summary>
+    Public Sub Press(f As Form, keys As Keys)
+        Dim m = Message.Create(f.Handle, &H100, New IntPtr(keys And Keys.KeyCode), IntPtr.Zero)
+        GetType(Form).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {m, keys})
+    End Sub
+
+    ''' <summary>A folder of the test's own files, made empty.</summary>
+    Public Function TempDir(name As String) As String
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "lanravio-" & name)
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        IO.Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    ''' <summary>Writes an image file of one colour, its left half in the second colour if given (bmp or png by its name).</summary>
+    Public Function Img(dir As String, name As String, w As Integer, h As Integer, c As Color, Optional left As Color? = Nothing) As String
+        Dim path = IO.Path.Combine(dir, name)
+        Using b As New Bitmap(w, h), g = Graphics.FromImage(b)
+            g.Clear(c)
+            If left.HasValue Then g.FillRectangle(New SolidBrush(left.Value), 0, 0, w \ 2, h)
+            b.Save(path, If(name.ToLower.EndsWith("bmp"), Imaging.ImageFormat.Bmp, Imaging.ImageFormat.Png))
+        End Using
+        Return path
+    End Function
+
+    Public ReadOnly White As Integer = Color.White.ToArgb(), Black As Integer = Color.Black.ToArgb()
+
+    ''' <summary>The colour (ARGB) of one pixel of a picture box's image.</summary>
+    Public Function Px(pic As PictureBox, x As Integer, y As Integer) As Integer
+        Return DirectCast(pic.Image, Bitmap).GetPixel(x, y).ToArgb()
+    End Function
+
     Private Main As LanraVio.FormMain
+    Public ReadOnly Settings As String = IO.Path.Combine(AppDir, "XMLDB", "AppSetting.xml")
 
     ''' <summary>
     ''' Closes the main window left by an earlier test (answering its question, which saves the
-    ''' settings), drops the settings file, and shows a new default instance from the data in the
-    ''' working folder. Returns the texts of the boxes its start showed.
+    ''' settings), drops the settings file unless kept, and shows a new default instance from the data in the
+    ''' working folder, or in dataDir. Returns the texts of the boxes its start showed.
     ''' </summary>
-    Public Function OpenMain(Optional ByRef seen As List(Of String) = Nothing) As LanraVio.FormMain
+    Public Function OpenMain(Optional ByRef seen As List(Of String) = Nothing, Optional keepSettings As Boolean = False, Optional dataDir As String = Nothing) As LanraVio.FormMain
         If Main IsNot Nothing AndAlso Not Main.IsDisposed Then Answering(Sub() Main.Close(), Nothing, DialogResult.OK)
-        IO.File.Delete(IO.Path.Combine(AppDir, "XMLDB", "AppSetting.xml"))
+        If Not keepSettings Then IO.File.Delete(Settings)
         Main = LanraVio.My.MyProject.Forms.FormMain
-        seen = Answering(Sub() Main.Show(), Nothing, DialogResult.OK)
+        Environment.CurrentDirectory = If(dataDir, AppDir)
+        Try
+            seen = Answering(Sub() Main.Show(), Nothing, DialogResult.OK)
+        Finally
+            Environment.CurrentDirectory = AppDir
+        End Try
         Return Main
     End Function
 
