@@ -3,12 +3,11 @@ Imports System.Net
 ''' <summary>Starts the texture site's stand-in (stubs/site.py) on a free loopback port, serving a copy of its files, as the program's proxy.</summary>
 Public Class SiteFixture
     Implements IDisposable
-    Public ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "lanravio-site")
+    Public ReadOnly Folder As String = TempDir("site")
     Private ReadOnly Server As Process
 
     Public Sub New()
         Dim stubs = IO.Path.Combine(RepoDir, "stubs")
-        IO.Directory.CreateDirectory(Folder)
         For Each f In IO.Directory.GetFiles(IO.Path.Combine(stubs, "compose_data"))
             IO.File.Copy(f, IO.Path.Combine(Folder, IO.Path.GetFileName(f)), True)
         Next
