@@ -60,8 +60,7 @@ Partial Public Class FormMain
             ' the defaults below then apply.
             Try
                 Dim s As New Xml.Serialization.XmlSerializer(GetType(AppSetting()))
-                ' This path is built from StartupPath, while the data files in subAdoTableCrt use
-                ' relative paths that resolve against the working directory.
+                ' This path is built from StartupPath, like the data files in subAdoTableCrt.
                 fa_xml = New FileStream(Application.StartupPath & "\XMLDB\AppSetting.xml", FileMode.Open)
                 mAppsets = DirectCast(s.Deserialize(fa_xml), AppSetting())
                 fa_xml.Close()
@@ -149,7 +148,7 @@ Partial Public Class FormMain
         Try
             ToolsMsg.Text = "データ読み込み中です。しばらくお待ちください。"
             '----------------------------------------------------------------------------       データセットにテーブル データ取り込み[グループ]
-            fa_xsd = New StreamReader("XMLDB\GouCategory.xsd", System.Text.Encoding.UTF8)
+            fa_xsd = New StreamReader(Application.StartupPath & "\XMLDB\GouCategory.xsd", System.Text.Encoding.UTF8)
             ' The schema is read before the data, so ReadXml fills columns typed by the xsd. The
             ' name given here must match the lookup by name in Tables below.
             madoTbl = New DataTable("GouCategory")
@@ -159,37 +158,37 @@ Partial Public Class FormMain
             ' through madoDset.Tables.
             madoTbl.Dispose()
             madoTbl = Nothing
-            fa = New StreamReader("XMLDB\GouCategory.xml", System.Text.Encoding.UTF8)
+            fa = New StreamReader(Application.StartupPath & "\XMLDB\GouCategory.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("GouCategory").ReadXml(fa)
             fa_xsd.Dispose() : fa.Dispose()
             '-----------------------------------------------------------------------       データセットにテーブル データ取り込み[感動車両カテゴリー]
-            fa_xsd = New StreamReader("XMLDB\CarCategory.xsd", System.Text.Encoding.UTF8)
+            fa_xsd = New StreamReader(Application.StartupPath & "\XMLDB\CarCategory.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("CarCategory")
             madoTbl.ReadXmlSchema(fa_xsd)
             madoDset.Tables.Add(madoTbl)
             madoTbl.Dispose()
             madoTbl = Nothing
-            fa = New StreamReader("XMLDB\CarCategory.xml", System.Text.Encoding.UTF8)
+            fa = New StreamReader(Application.StartupPath & "\XMLDB\CarCategory.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("CarCategory").ReadXml(fa)
             fa_xsd.Dispose() : fa.Dispose()
             '-----------------------------------------------------------------------       データセットにテーブル データ取り込み[部品位置]
-            fa_xsd = New StreamReader("XMLDB\Parts.xsd", System.Text.Encoding.UTF8)
+            fa_xsd = New StreamReader(Application.StartupPath & "\XMLDB\Parts.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("Parts")
             madoTbl.ReadXmlSchema(fa_xsd)
             madoDset.Tables.Add(madoTbl)
             madoTbl.Dispose()
             madoTbl = Nothing
-            fa = New StreamReader("XMLDB\Parts.xml", System.Text.Encoding.UTF8)
+            fa = New StreamReader(Application.StartupPath & "\XMLDB\Parts.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("Parts").ReadXml(fa)
             fa_xsd.Dispose() : fa.Dispose()
             '----------------------------------------------------------------------------       データセットにテーブル データ取り込み[サブ部品位置]
-            fa_xsd = New StreamReader("XMLDB\SubParts.xsd", System.Text.Encoding.UTF8)
+            fa_xsd = New StreamReader(Application.StartupPath & "\XMLDB\SubParts.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("SubParts")
             madoTbl.ReadXmlSchema(fa_xsd)
             madoDset.Tables.Add(madoTbl)
             madoTbl.Dispose()
             madoTbl = Nothing
-            fa = New StreamReader("XMLDB\SubParts.xml", System.Text.Encoding.UTF8)
+            fa = New StreamReader(Application.StartupPath & "\XMLDB\SubParts.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("SubParts").ReadXml(fa)
             '----------------------------------------------------------------------------         取り込み後　読み取り専用接続のデータビュー生成
             madoGouView = New DataView(madoDset.Tables("GouCategory"))

@@ -245,7 +245,7 @@ Partial Public Class FormMain
             ' The tree is cleared first, so a call where neither button is checked leaves it
             ' empty.
             TreeView.Nodes.Clear()
-            ' The previous key starts as Nothing, so the first row normally opens a parent node.
+            ' The first row always opens a parent node, even when its key is empty (Nothing = "" in VB).
             Dim midxold As String = Nothing
             Dim midxnew As String = Nothing
             Dim mnode As TreeNode = Nothing
@@ -257,7 +257,7 @@ Partial Public Class FormMain
                     madoPartsView.Sort = "gousuu ASC,goudno ASC"
                     For i As Integer = 0 To madoPartsView.Count - 1
                         midxnew = madoPartsView(i)("gousuu").ToString
-                        If midxnew <> midxold Then
+                        If mnode Is Nothing OrElse midxnew <> midxold Then
                             midxold = midxnew
                             ' Single quotes are doubled to make a valid RowFilter string literal.
                             ' The lookup expects at least one matching row in the group view.
@@ -278,7 +278,7 @@ Partial Public Class FormMain
                     madoPartsView.Sort = "carcate ASC,cardno ASC"
                     For i As Integer = 0 To madoPartsView.Count - 1
                         midxnew = madoPartsView(i)("carcate").ToString
-                        If midxnew <> midxold Then
+                        If mnode Is Nothing OrElse midxnew <> midxold Then
                             midxold = midxnew
                             ' Single quotes are doubled for the same RowFilter literal rule as in
                             ' the number view.

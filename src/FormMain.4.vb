@@ -16,6 +16,7 @@ Partial Public Class FormMain
         Dim vstrSampleFile As String = Nothing
         Dim vintPos As Integer
         Dim vintDotPos As Integer
+        Dim vblnBaseNG As Boolean = False
 
         ' Created before the outer Try so that its Finally can dispose it on every path.
         Dim vobjWC As WebClient = New WebClient
@@ -61,6 +62,7 @@ Partial Public Class FormMain
                     ' load failure falls into the bare Catch below and is ignored silently.
                     picBaseFile.Load(vstrBaseFilePath)
                 Catch ex As FileNotFoundException
+                    vblnBaseNG = True
                     If chkFileNGMsg.Checked Then
                         ' DownloadFile blocks the UI thread. The Finally below sets Enabled back
                         ' to True on every path, including a failed download or a file that was
@@ -72,6 +74,7 @@ Partial Public Class FormMain
                             ' local path that failed to load, and is then loaded again from there.
                             vobjWC.DownloadFile(cstrTesturl & lblBaseFile.Text, vstrBaseFilePath)
                             picBaseFile.Load(vstrBaseFilePath)
+                            vblnBaseNG = False
                         Catch
                             ' A failed connection, a missing URL and a failed reload after
                             ' downloading all show this same message.
@@ -83,6 +86,7 @@ Partial Public Class FormMain
                         MessageBox.Show("ベースファイルが見つかりません。" & vbCrLf & vstrBaseFilePath & " が存在するか確認して下さい。" & vbCrLf & vbCrLf & "右上リンクよりベースファイルをダウンロードし上記パスへ格納して下さい。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 Catch
+                    vblnBaseNG = True
                 Finally
                     Me.Enabled = True
                 End Try
@@ -111,7 +115,8 @@ Partial Public Class FormMain
             End If
 
             'ボタンEnable
-            If picBaseFile.Image IsNot Nothing Then
+            ' picBaseFile shows the error image after a failed load, so the flag decides.
+            If picBaseFile.Image IsNot Nothing AndAlso Not vblnBaseNG Then
                 btnPreview.Enabled = True
                 btnSave.Enabled = True
                 MenusFilePreview.Enabled = True

@@ -100,6 +100,8 @@ Partial Public Class FormMain
                         End Try
 
                         Try
+                            picSampleFile.Image.Dispose()
+                            picSampleFile.Image = Nothing
                             picSampleFile.Load(strBaseName)
                         Catch ex As Exception
                             picSampleFile.Image = CType(picSampleFile.ErrorImage.Clone, Image)

@@ -391,9 +391,9 @@ Partial Public Class FormMain
     ''' </summary>
     ''' <remarks></remarks>
     Private Sub subSaveFile()
-        Dim bmp As New Bitmap(128, 128)
+        Dim bmp As Bitmap = Nothing
+        Dim sfd As SaveFileDialog = Nothing
         Try
-            Dim sfd As SaveFileDialog = Nothing
             '「ファイルを保存」ダイアログボックスの作成
             sfd = New SaveFileDialog()
             '[ファイルの種類]に表示される選択肢を指定する
@@ -414,7 +414,7 @@ Partial Public Class FormMain
 
             'ダイアログを表示する
             If sfd.ShowDialog() <> Windows.Forms.DialogResult.OK Then
-                ' On cancel nothing is written, and the Finally block still disposes bmp.
+                ' On cancel nothing is written, and the Finally block still disposes sfd.
                 Exit Sub
             End If
 
@@ -434,6 +434,10 @@ Partial Public Class FormMain
             If bmp IsNot Nothing Then
                 bmp.Dispose()
                 bmp = Nothing
+            End If
+            If sfd IsNot Nothing Then
+                sfd.Dispose()
+                sfd = Nothing
             End If
         End Try
 

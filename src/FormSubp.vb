@@ -480,27 +480,27 @@ CRT_FIN:
             'parts
             If lblNo1.ForeColor = cOKcolor AndAlso picNo1.Image Is Nothing = False Then
                 lrect.X = mNo1(0) : lrect.Y = mNo1(1) : lrect.Width = mNo1(2) : lrect.Height = mNo1(3)
-                grfTemp.DrawImage(picNo1.Image, lrect)
+                grfTemp.DrawImage(picNo1.Image, lrect, 0, 0, picNo1.Image.Width, picNo1.Image.Height, GraphicsUnit.Pixel, imgTemp)
             End If
             If lblNo2.ForeColor = cOKcolor AndAlso picNo2.Image Is Nothing = False Then
                 lrect.X = mNo2(0) : lrect.Y = mNo2(1) : lrect.Width = mNo2(2) : lrect.Height = mNo2(3)
-                grfTemp.DrawImage(picNo2.Image, lrect)
+                grfTemp.DrawImage(picNo2.Image, lrect, 0, 0, picNo2.Image.Width, picNo2.Image.Height, GraphicsUnit.Pixel, imgTemp)
             End If
             If lblNo3.ForeColor = cOKcolor AndAlso picNo3.Image Is Nothing = False Then
                 lrect.X = mNo3(0) : lrect.Y = mNo3(1) : lrect.Width = mNo3(2) : lrect.Height = mNo3(3)
-                grfTemp.DrawImage(picNo3.Image, lrect)
+                grfTemp.DrawImage(picNo3.Image, lrect, 0, 0, picNo3.Image.Width, picNo3.Image.Height, GraphicsUnit.Pixel, imgTemp)
             End If
             If lblNo4.ForeColor = cOKcolor AndAlso picNo4.Image Is Nothing = False Then
                 lrect.X = mNo4(0) : lrect.Y = mNo4(1) : lrect.Width = mNo4(2) : lrect.Height = mNo4(3)
-                grfTemp.DrawImage(picNo4.Image, lrect)
+                grfTemp.DrawImage(picNo4.Image, lrect, 0, 0, picNo4.Image.Width, picNo4.Image.Height, GraphicsUnit.Pixel, imgTemp)
             End If
             If lblNo5.ForeColor = cOKcolor AndAlso picNo5.Image Is Nothing = False Then
                 lrect.X = mNo5(0) : lrect.Y = mNo5(1) : lrect.Width = mNo5(2) : lrect.Height = mNo5(3)
-                grfTemp.DrawImage(picNo5.Image, lrect)
+                grfTemp.DrawImage(picNo5.Image, lrect, 0, 0, picNo5.Image.Width, picNo5.Image.Height, GraphicsUnit.Pixel, imgTemp)
             End If
             If lblNo6.ForeColor = cOKcolor AndAlso picNo6.Image Is Nothing = False Then
                 lrect.X = mNo6(0) : lrect.Y = mNo6(1) : lrect.Width = mNo6(2) : lrect.Height = mNo6(3)
-                grfTemp.DrawImage(picNo6.Image, lrect)
+                grfTemp.DrawImage(picNo6.Image, lrect, 0, 0, picNo6.Image.Width, picNo6.Image.Height, GraphicsUnit.Pixel, imgTemp)
             End If
 
             ' The old preview is disposed before it is replaced, so repeated previews do not pile
@@ -620,10 +620,10 @@ CRT_FIN:
     ''' writing anything.
     ''' </summary>
     Private Sub subSaveFile()
-        Dim bmpTemp As New Bitmap(mSizeX, mSizeY)
+        Dim bmpTemp As Bitmap = Nothing
+        Dim dlgSaveFile As SaveFileDialog = Nothing
 
         Try
-            Dim dlgSaveFile As SaveFileDialog = Nothing
             dlgSaveFile = New SaveFileDialog()
             dlgSaveFile.Filter = "PNGファイル(*.png)|*.png"
             dlgSaveFile.DefaultExt = "png"
@@ -651,6 +651,11 @@ CRT_FIN:
             Else
                 bmpTemp.Dispose()
                 bmpTemp = Nothing
+            End If
+            If dlgSaveFile Is Nothing Then
+            Else
+                dlgSaveFile.Dispose()
+                dlgSaveFile = Nothing
             End If
         End Try
     End Sub

@@ -56,20 +56,18 @@ Public Class DataTests
 
     <Fact>
     Public Sub BadCoordinatesGiveTheirMessage()
-        Dim dir = TempDir("bad")
-        IO.Directory.CreateDirectory(IO.Path.Combine(dir, "XMLDB"))
-        For Each f In IO.Directory.GetFiles(IO.Path.Combine(AppDir, "XMLDB"), "*.xs*")
-            IO.File.Copy(f, IO.Path.Combine(dir, "XMLDB", IO.Path.GetFileName(f)), True)
-        Next
-        For Each f In IO.Directory.GetFiles(IO.Path.Combine(AppDir, "XMLDB"), "*.xml")
-            IO.File.WriteAllText(IO.Path.Combine(dir, "XMLDB", IO.Path.GetFileName(f)), IO.File.ReadAllText(f).Replace("8:4:48:12", "8:4:x:12"))
-        Next
+        Dim parts = IO.Path.Combine(AppDir, "XMLDB", "Parts.xml")
         OnUi(Sub()
-                 Dim main = OpenMain(dataDir:=dir)
-                 Dim seen = Answering(Sub() main.TreeView.SelectedNode = main.TreeView.Nodes(0).Nodes(0), Nothing, DialogResult.OK)
-                 Assert.Equal({"方向幕の座標データが不正です。"}, seen)
-                 Assert.Equal(Color.Blue, main.lblHoukoumaku.ForeColor)
-                 Assert.Equal(4D, main.numHoukouMakuY.Value)
+                 Try
+                     IO.File.WriteAllText(parts, IO.File.ReadAllText(parts).Replace("8:4:48:12", "8:4:x:12"))
+                     Dim main = OpenMain()
+                     Dim seen = Answering(Sub() main.TreeView.SelectedNode = main.TreeView.Nodes(0).Nodes(0), Nothing, DialogResult.OK)
+                     Assert.Equal({"方向幕の座標データが不正です。"}, seen)
+                     Assert.Equal(Color.Blue, main.lblHoukoumaku.ForeColor)
+                     Assert.Equal(4D, main.numHoukouMakuY.Value)
+                 Finally
+                     RestoreData()
+                 End Try
              End Sub)
     End Sub
 

@@ -28,14 +28,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub StartWithoutDataGivesItsMessage()
-        Dim dir = TempDir("nodata")
-        IO.Directory.CreateDirectory(IO.Path.Combine(dir, "XMLDB"))
+    Public Sub StartFindsItsDataFromAnyFolderAndGivesItsMessageWithout()
         OnUi(Sub()
                  Dim seen As List(Of String) = Nothing
-                 Dim main = OpenMain(seen, dataDir:=dir)
-                 Assert.Equal("座標データが見つかりません。メニューのツールから「最新座標取得」を選択して下さい。", seen(0))
-                 Assert.Equal(0, main.TreeView.Nodes.Count)
+                 Dim main = OpenMain(seen, workDir:=TempDir("elsewhere"))
+                 Assert.Empty(seen)
+                 Assert.Equal(2, main.TreeView.Nodes.Count)
+                 Try
+                     IO.File.Delete(IO.Path.Combine(AppDir, "XMLDB", "GouCategory.xsd"))
+                     main = OpenMain(seen)
+                     Assert.Equal("座標データが見つかりません。メニューのツールから「最新座標取得」を選択して下さい。", seen(0))
+                     Assert.Equal(0, main.TreeView.Nodes.Count)
+                 Finally
+                     RestoreData()
+                 End Try
              End Sub)
     End Sub
 

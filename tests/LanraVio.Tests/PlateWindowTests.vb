@@ -7,10 +7,10 @@ Public Class PlateWindowTests
         Return Answering(Sub() main.btnSubpH.PerformClick(), path, New Action(Of Form)(Sub(f) work(DirectCast(f, FormSubp))), DialogResult.OK)
     End Function
 
-    ''' <summary>Drops a gray base and a red and a blue digit on slots 1 and 2, and previews with F2.</summary>
+    ''' <summary>Drops a gray base and a red digit with a black left half and a blue digit on slots 1 and 2, and previews with F2.</summary>
     Private Shared Sub Compose(sp As FormSubp, dir As String)
         Drop(sp.lblBaseFile, Img(dir, "base.png", 64, 16, Color.Gray))
-        Drop(sp.lblNo1, Img(dir, "1.png", 8, 8, Color.Red))
+        Drop(sp.lblNo1, Img(dir, "1.png", 8, 8, Color.Red, Color.Black))
         Drop(sp.lblNo2, Img(dir, "2.png", 8, 8, Color.Blue))
         Raise(sp, "OnKeyUp", New KeyEventArgs(Keys.F2))
     End Sub
@@ -53,7 +53,8 @@ Public Class PlateWindowTests
                  Dim seen = InPlateWindow(main, Sub(sp)
                                                     Compose(sp, dir)
                                                     Dim p = sp.picPreview
-                                                    Assert.Equal({Color.Red.ToArgb(), Color.Blue.ToArgb(), Color.Gray.ToArgb()}, {Px(p, 8, 8), Px(p, 24, 8), Px(p, 40, 8)})
+                                                    ' The digits' pure black is transparent: the base shows through it.
+                                                    Assert.Equal({Color.Gray.ToArgb(), Color.Red.ToArgb(), Color.Blue.ToArgb(), Color.Gray.ToArgb()}, {Px(p, 3, 8), Px(p, 12, 8), Px(p, 24, 8), Px(p, 40, 8)})
                                                     sp.btnSave.PerformClick()
                                                     Using saved As New Bitmap(file)
                                                         Assert.Equal(Imaging.ImageFormat.Png.Guid, saved.RawFormat.Guid)

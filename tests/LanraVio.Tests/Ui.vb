@@ -28,9 +28,7 @@ Public Module Ui
         SetMainArgs(1, {IO.Path.Combine(AppDir, "LanraVio.exe")})
         Environment.CurrentDirectory = AppDir
         ' A run that failed may have left the database changed: start from the shipped one.
-        For Each f In IO.Directory.GetFiles(IO.Path.Combine(RepoDir, "src", "XMLDB"))
-            IO.File.Copy(f, IO.Path.Combine(AppDir, "XMLDB", IO.Path.GetFileName(f)), True)
-        Next
+        RestoreData()
         Dim t As New Thread(Sub()
                                 For Each job In Jobs.GetConsumingEnumerable()
                                     job()
@@ -41,6 +39,13 @@ Public Module Ui
         t.Start()
         Return t
     End Function
+
+    ''' <summary>Puts the shipped database back beside the program.</summary>
+    Public Sub RestoreData()
+        For Each f In IO.Directory.GetFiles(IO.Path.Combine(RepoDir, "src", "XMLDB"))
+            IO.File.Copy(f, IO.Path.Combine(AppDir, "XMLDB", IO.Path.GetFileName(f)), True)
+        Next
+    End Sub
 
     ''' <summary>
     ''' Runs body on the UI thread and rethrows what it throws. A modal box that nothing answers
@@ -183,14 +188,14 @@ Public Module Ui
 
     ''' <summary>
     ''' Closes the main window left by an earlier test (answering its question, which saves the
-    ''' settings), drops the settings file unless kept, and shows a new default instance from the data in the
-    ''' working folder, or in dataDir. Returns the texts of the boxes its start showed.
+    ''' settings), drops the settings file unless kept, and shows a new default instance, started in
+    ''' the program's folder or in workDir. Returns the texts of the boxes its start showed.
     ''' </summary>
-    Public Function OpenMain(Optional ByRef seen As List(Of String) = Nothing, Optional keepSettings As Boolean = False, Optional dataDir As String = Nothing) As LanraVio.FormMain
+    Public Function OpenMain(Optional ByRef seen As List(Of String) = Nothing, Optional keepSettings As Boolean = False, Optional workDir As String = Nothing) As LanraVio.FormMain
         If Main IsNot Nothing AndAlso Not Main.IsDisposed Then Answering(Sub() Main.Close(), Nothing, DialogResult.OK)
         If Not keepSettings Then IO.File.Delete(Settings)
         Main = LanraVio.My.MyProject.Forms.FormMain
-        Environment.CurrentDirectory = If(dataDir, AppDir)
+        Environment.CurrentDirectory = If(workDir, AppDir)
         Try
             seen = Answering(Sub() Main.Show(), Nothing, DialogResult.OK)
         Finally
