@@ -270,7 +270,7 @@ Partial Public Class FormMain
     ''' The chosen folder replaces mstrSaveDir only on OK. Cancelling keeps the previous value,
     ''' which is also the folder preselected when the dialog opens.
     ''' </summary>
-    Private Sub MenusNothing_Click(sender As Object, e As EventArgs) Handles MenusToolCastamu.Click
+    Private Sub MenusToolCastamu_Click(sender As Object, e As EventArgs) Handles MenusToolCastamu.Click
         Try
             Dim flform As FolderBrowserDialog = Nothing
             flform = New FolderBrowserDialog

@@ -229,7 +229,7 @@ Partial Public Class FormMain
         End Try
     End Sub
 
-    Private Sub MenusHekpVer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusHelpVerinfo.Click
+    Private Sub MenusHelpVerinfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusHelpVerinfo.Click
         Try
             Dim fv As New FormVer
             fv.ShowDialog()

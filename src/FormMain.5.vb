@@ -41,7 +41,7 @@ Partial Public Class FormMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub lblBaseFile_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSyahyo.DragLeave, lblNoplateS.DragLeave, lblNoplateSbase.DragLeave, lblNoplateF.DragLeave, lblNoplateFbase.DragLeave, lblMakerPlate.DragLeave, lblKumeiFuda.DragLeave, lblIkisakiMaku.DragLeave, lblHoukoumaku.DragLeave, lblHeadMark.DragLeave, lblGousyaFuda.DragLeave, lblBaseFile.DragLeave, lblUnban1.DragLeave, lblUnban2.DragLeave, lblUnban3.DragLeave, lblSyubetuFuda.DragLeave
+    Private Sub lbl_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblSyahyo.DragLeave, lblNoplateS.DragLeave, lblNoplateSbase.DragLeave, lblNoplateF.DragLeave, lblNoplateFbase.DragLeave, lblMakerPlate.DragLeave, lblKumeiFuda.DragLeave, lblIkisakiMaku.DragLeave, lblHoukoumaku.DragLeave, lblHeadMark.DragLeave, lblGousyaFuda.DragLeave, lblBaseFile.DragLeave, lblUnban1.DragLeave, lblUnban2.DragLeave, lblUnban3.DragLeave, lblSyubetuFuda.DragLeave
         Try
             ' The cursor is reset when the drag leaves a label.
             Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -57,7 +57,7 @@ Partial Public Class FormMain
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub lblBaseFile_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblSyahyo.DragDrop, lblNoplateS.DragDrop, lblNoplateSbase.DragDrop, lblNoplateF.DragDrop, lblNoplateFbase.DragDrop, lblMakerPlate.DragDrop, lblKumeiFuda.DragDrop, lblIkisakiMaku.DragDrop, lblHoukoumaku.DragDrop, lblHeadMark.DragDrop, lblGousyaFuda.DragDrop, lblBaseFile.DragDrop, lblUnban1.DragDrop, lblUnban2.DragDrop, lblUnban3.DragDrop, lblSyubetuFuda.DragDrop
+    Private Sub lbl_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblSyahyo.DragDrop, lblNoplateS.DragDrop, lblNoplateSbase.DragDrop, lblNoplateF.DragDrop, lblNoplateFbase.DragDrop, lblMakerPlate.DragDrop, lblKumeiFuda.DragDrop, lblIkisakiMaku.DragDrop, lblHoukoumaku.DragDrop, lblHeadMark.DragDrop, lblGousyaFuda.DragDrop, lblBaseFile.DragDrop, lblUnban1.DragDrop, lblUnban2.DragDrop, lblUnban3.DragDrop, lblSyubetuFuda.DragDrop
         Try
             Dim lbl As Label = CType(sender, Label)
             Dim astrFileName As String

@@ -52,7 +52,7 @@ Public Class FormSubp
 #End Region
 
 #Region "フォーム本体処理・初期化"
-    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormSubp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim pNode As TreeNode = Nothing
         Dim pChilledNode As TreeNode = Nothing
         'ロード時処理
@@ -282,7 +282,7 @@ Public Class FormSubp
     ''' <summary>
     ''' Resets the cursor when a drag leaves any drop label.
     ''' </summary>
-    Private Sub lblBaseFile_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblNo1.DragLeave, _
+    Private Sub lbl_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblNo1.DragLeave, _
         lblNo2.DragLeave, lblNo3.DragLeave, lblNo4.DragLeave, lblNo5.DragLeave, lblNo6.DragLeave, lblBaseFile.DragLeave
         'ドラッグドロップ取り込み場所から外れた場合マウスカーソルを標準に戻す
         Try
@@ -293,7 +293,7 @@ Public Class FormSubp
         End Try
     End Sub
 
-    Private Sub lblBaseFile_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblBaseFile.DragDrop, lblNo1.DragDrop, _
+    Private Sub lbl_DragDrop(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblBaseFile.DragDrop, lblNo1.DragDrop, _
         lblNo2.DragDrop, lblNo3.DragDrop, lblNo4.DragDrop, lblNo5.DragDrop, lblNo6.DragDrop
         Dim control As Label
         Dim strLoadFile As String
