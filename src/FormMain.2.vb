@@ -33,7 +33,7 @@ Partial Public Class FormMain
             '-------------------------------------------------------------------------------------------------------------------------------------------------
             '                                                                               真っ白ヘッダー部クリア
             '-------------------------------------------------------------------------------------------------------------------------------------------------
-            Call subHeansyuInit(True)
+            Call subHensyuInit(True)
             '-------------------------------------------------------------------------------------------------------------------------------------------------
             '                                                                            コモンエリア初期化
             '-------------------------------------------------------------------------------------------------------------------------------------------------
@@ -133,7 +133,7 @@ Partial Public Class FormMain
                 madoDset = Nothing
             End If
             '                                                                  終了時の環境設定を保存
-            subSaveSatting()
+            subSaveSetting()
         Catch ex As Exception
             Call subErrMsgShow(ex.Message, MethodBase.GetCurrentMethod.DeclaringType.ToString, MethodBase.GetCurrentMethod.Name)
         Finally
@@ -226,7 +226,7 @@ Partial Public Class FormMain
     Private Sub MenusFileNew_Click(sender As Object, e As EventArgs) Handles MenusFileNew.Click
         Try
             Call subBasefileInit()
-            Call subHeansyuInit(True)
+            Call subHensyuInit(True)
             Call btnClrCopy_Click(Nothing, Nothing)
         Catch ex As Exception
             Call subErrMsgShow(ex.Message, MethodBase.GetCurrentMethod.DeclaringType.ToString, MethodBase.GetCurrentMethod.Name)

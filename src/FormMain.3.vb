@@ -192,7 +192,7 @@ Partial Public Class FormMain
             End If
             ' The editing area and base file are reset, because the selection refers to the old
             ' data.
-            subHeansyuInit(True)
+            subHensyuInit(True)
             lblBaseName.Text = "ツリー表示から車両を選択して下さい。"
             subBasefileInit()
             ToolsMsg.Text = "ツリーから作成したい車両を選択し、各領域に部品画像をドラッグドロップして下さい。座標は左から X:→ Y:↓ WIDTH:幅 HEIGHT:高さ ﾌﾟﾚｰﾄ文字座標は X:→ Y:↓"

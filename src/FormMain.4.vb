@@ -30,7 +30,7 @@ Partial Public Class FormMain
 
             ' Called before any section below is touched. Those blocks only switch controls on and
             ' never off.
-            subHeansyuInit(False)
+            subHensyuInit(False)
             lblBaseName.Text = madoPartsView(vintPos)("basename").ToString
 
             ' When the label reads "手動ロード", the whole base and sample load is skipped and the

@@ -498,7 +498,7 @@ Partial Public Class FormMain
         Dim lbtmFile As Bitmap = Nothing
         Dim lbtmTemp As Bitmap = Nothing
         Dim larrFile() As String = Nothing
-        Dim lintStingX As Integer
+        Dim lintStringX As Integer
         Dim lgrphCanvas As Graphics = Nothing
         Dim larect As Rectangle
         Try
@@ -555,15 +555,15 @@ Partial Public Class FormMain
             ' capped at 128 whatever inWidth is. For example, X 40 with a 16-pixel digit gives 56,
             ' and X 120 with a 16-pixel digit gives 128. Only X advances; Y is left as given.
             If (inStringX + lbtmFile.Width) > 128 Then
-                lintStingX = 128
+                lintStringX = 128
             Else
-                lintStingX = inStringX + lbtmFile.Width
+                lintStringX = inStringX + lbtmFile.Width
             End If
         Catch ex As Exception
             Me.subErrMsgShow(ex.Message, System.Reflection.MethodInfo.GetCurrentMethod.DeclaringType.ToString, System.Reflection.MethodInfo.GetCurrentMethod.Name)
             ' Callers treat 0 as failure and keep their X value, so any error leaves the start
             ' position unchanged.
-            lintStingX = 0
+            lintStringX = 0
         Finally
             If Not lgrphCanvas Is Nothing Then
                 lgrphCanvas.Dispose()
@@ -580,7 +580,7 @@ Partial Public Class FormMain
                 lbtmFile = Nothing
             End If
         End Try
-        fncNoImageAdd = lintStingX
+        fncNoImageAdd = lintStringX
     End Function
 
 

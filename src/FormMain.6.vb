@@ -234,7 +234,7 @@ Partial Public Class FormMain
     ''' サブルーチン 全てに非対応色付け
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub subHeansyuInit(ByVal inImgClr As Boolean)
+    Private Sub subHensyuInit(ByVal inImgClr As Boolean)
         Try
             ' Turning off AllowDrop stops images being dropped onto a part while it is disabled.
             lblHoukoumaku.AllowDrop = False
@@ -443,7 +443,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub subSaveSatting()
+    Private Sub subSaveSetting()
         Dim xSer As XmlSerializer
         Dim fs As FileStream
         Dim lngMaxLen As Integer

@@ -116,7 +116,7 @@ Public Class FormSubp
 
             ' False keeps the digit images already dropped, so they carry over to the next part.
             ' Only the enable flag and colour of each slot are reset here.
-            Call subHeansyuInit(False)
+            Call subHensyuInit(False)
 
             'パーツ名取得
             lblSpName.Text = FormMain.madoSubPartsView.Item(idx).Item("spname").ToString
@@ -297,7 +297,7 @@ Public Class FormSubp
         lblNo2.DragDrop, lblNo3.DragDrop, lblNo4.DragDrop, lblNo5.DragDrop, lblNo6.DragDrop
         Dim control As Label
         Dim strLoadFile As String
-        Dim fileFrops() As String
+        Dim fileDrops() As String
 
         Try
             'イベントが発生したコントロールを取得
@@ -305,14 +305,14 @@ Public Class FormSubp
             Dim strMtcFile As String = Nothing
 
             'ドロップされたファイル名を取得
-            fileFrops = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
+            fileDrops = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
             ' Only the first file is used when several are dropped.
-            strLoadFile = fileFrops(0)
+            strLoadFile = fileDrops(0)
 
 
             '画像ファイルだけをドラッグドロップに制限
-            If fileFrops(0).EndsWith("bmp") = True OrElse fileFrops(0).EndsWith("png") = True _
-                OrElse fileFrops(0).EndsWith("BMP") = True OrElse fileFrops(0).EndsWith("PNG") = True Then
+            If fileDrops(0).EndsWith("bmp") = True OrElse fileDrops(0).EndsWith("png") = True _
+                OrElse fileDrops(0).EndsWith("BMP") = True OrElse fileDrops(0).EndsWith("PNG") = True Then
             Else
                 GoTo CRT_FIN
             End If
@@ -565,7 +565,7 @@ CRT_FIN:
     ''' <summary>
     ''' True also disposes and clears the six digit images. The calls shown here pass False.
     ''' </summary>
-    Private Sub subHeansyuInit(ByVal inImgClr As Boolean)
+    Private Sub subHensyuInit(ByVal inImgClr As Boolean)
         Try
             lblNo1.AllowDrop = False
             If inImgClr = True AndAlso picNo1.Image Is Nothing = False Then
