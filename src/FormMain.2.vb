@@ -88,16 +88,16 @@ Partial Public Class FormMain
                     Me.Top = CInt(mAppsets(1).IniData) : Me.Left = CInt(mAppsets(2).IniData)
                 End If
             End If
-            '                                                                             「傷とりNGの際ポップアップしない」
+            '                                                                             「ベースファイルが無い時自動ダウンロードする」
             If mAppsets(3) Is Nothing Then
                 ' A missing slot 3 defaults to checked. Otherwise only the exact string "1" checks
                 ' the box; any other value unchecks it.
-                chkFileNGMsg.Checked = True
+                chkAutoDownload.Checked = True
             Else
                 If mAppsets(3).IniData = "1" Then
-                    chkFileNGMsg.Checked = True
+                    chkAutoDownload.Checked = True
                 Else
-                    chkFileNGMsg.Checked = False
+                    chkAutoDownload.Checked = False
                 End If
             End If
             '-------------------------------------------------------------------------------------------------------------------------------------------------

@@ -46,7 +46,7 @@ Partial Public Class FormMain
             Try
                 ' If the download fails, the backup is moved back to the live name so the table
                 ' stays usable.
-                mwc.DownloadFile(cstrTesturl & "Parts.xml", Application.StartupPath & "\XMLDB\Parts.xml")
+                mwc.DownloadFile(cstrComposeDataUrl & "Parts.xml", Application.StartupPath & "\XMLDB\Parts.xml")
             Catch ex As Exception
                 MessageBox.Show("接続できないか、Parts.xml が見つかりません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 File.Move(Application.StartupPath & "\XMLDB\Parts.bxml", Application.StartupPath & "\XMLDB\Parts.xml")
@@ -63,7 +63,7 @@ Partial Public Class FormMain
                 Exit Sub
             End Try
             Try
-                mwc.DownloadFile(cstrTesturl & "Parts.xsd", Application.StartupPath & "\XMLDB\Parts.xsd")
+                mwc.DownloadFile(cstrComposeDataUrl & "Parts.xsd", Application.StartupPath & "\XMLDB\Parts.xsd")
             Catch ex As Exception
                 MessageBox.Show("接続できないか、Parts.xsd が見つかりません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 File.Move(Application.StartupPath & "\XMLDB\Parts.bxsd", Application.StartupPath & "\XMLDB\Parts.xsd")
@@ -83,7 +83,7 @@ Partial Public Class FormMain
                 Exit Sub
             End Try
             Try
-                mwc.DownloadFile(cstrTesturl & "CarCategory.xml", Application.StartupPath & "\XMLDB\CarCategory.xml")
+                mwc.DownloadFile(cstrComposeDataUrl & "CarCategory.xml", Application.StartupPath & "\XMLDB\CarCategory.xml")
             Catch ex As Exception
                 MessageBox.Show("接続できないか、CarCategory.xml が見つかりません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 File.Move(Application.StartupPath & "\XMLDB\CarCategory.bxml", Application.StartupPath & "\XMLDB\CarCategory.xml")
@@ -97,7 +97,7 @@ Partial Public Class FormMain
                 Exit Sub
             End Try
             Try
-                mwc.DownloadFile(cstrTesturl & "CarCategory.xsd", Application.StartupPath & "\XMLDB\CarCategory.xsd")
+                mwc.DownloadFile(cstrComposeDataUrl & "CarCategory.xsd", Application.StartupPath & "\XMLDB\CarCategory.xsd")
             Catch ex As Exception
                 MessageBox.Show("接続できないか、CarCategory.xsd が見つかりません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 File.Move(Application.StartupPath & "\XMLDB\CarCategory.bxsd", Application.StartupPath & "\XMLDB\CarCategory.xsd")
@@ -116,7 +116,7 @@ Partial Public Class FormMain
                 Exit Sub
             End Try
             Try
-                mwc.DownloadFile(cstrTesturl & "GouCategory.xml", Application.StartupPath & "\XMLDB\GouCategory.xml")
+                mwc.DownloadFile(cstrComposeDataUrl & "GouCategory.xml", Application.StartupPath & "\XMLDB\GouCategory.xml")
             Catch ex As Exception
                 MessageBox.Show("接続できないか、GouCategory.xml が見つかりません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 File.Move(Application.StartupPath & "\XMLDB\GouCategory.bxml", Application.StartupPath & "\XMLDB\GouCategory.xml")
@@ -130,7 +130,7 @@ Partial Public Class FormMain
                 Exit Sub
             End Try
             Try
-                mwc.DownloadFile(cstrTesturl & "GouCategory.xsd", Application.StartupPath & "\XMLDB\GouCategory.xsd")
+                mwc.DownloadFile(cstrComposeDataUrl & "GouCategory.xsd", Application.StartupPath & "\XMLDB\GouCategory.xsd")
             Catch ex As Exception
                 MessageBox.Show("接続できないか、GouCategory.xsd が見つかりません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 File.Move(Application.StartupPath & "\XMLDB\GouCategory.bxsd", Application.StartupPath & "\XMLDB\GouCategory.xsd")
@@ -149,7 +149,7 @@ Partial Public Class FormMain
                 Exit Sub
             End Try
             Try
-                mwc.DownloadFile(cstrTesturl & "SubParts.xml", Application.StartupPath & "\XMLDB\SubParts.xml")
+                mwc.DownloadFile(cstrComposeDataUrl & "SubParts.xml", Application.StartupPath & "\XMLDB\SubParts.xml")
             Catch ex As Exception
                 MessageBox.Show("接続できないか、SubParts.xml が見つかりません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 File.Move(Application.StartupPath & "\XMLDB\SubParts.bxml", Application.StartupPath & "\XMLDB\SubParts.xml")
@@ -163,7 +163,7 @@ Partial Public Class FormMain
                 Exit Sub
             End Try
             Try
-                mwc.DownloadFile(cstrTesturl & "SubParts.xsd", Application.StartupPath & "\XMLDB\SubParts.xsd")
+                mwc.DownloadFile(cstrComposeDataUrl & "SubParts.xsd", Application.StartupPath & "\XMLDB\SubParts.xsd")
             Catch ex As Exception
                 MessageBox.Show("接続できないか、SubParts.xsd が見つかりません。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 File.Move(Application.StartupPath & "\XMLDB\SubParts.bxsd", Application.StartupPath & "\XMLDB\SubParts.xsd")

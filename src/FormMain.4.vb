@@ -63,16 +63,16 @@ Partial Public Class FormMain
                     picBaseFile.Load(vstrBaseFilePath)
                 Catch ex As FileNotFoundException
                     vblnBaseNG = True
-                    If chkFileNGMsg.Checked Then
+                    If chkAutoDownload.Checked Then
                         ' DownloadFile blocks the UI thread. The Finally below sets Enabled back
                         ' to True on every path, including a failed download or a file that was
                         ' found at once.
                         Me.Enabled = False
                         Try
-                            ' The file name is appended to cstrTesturl as-is, so cstrTesturl must
+                            ' The file name is appended to cstrComposeDataUrl as-is, so the URL must
                             ' already end with its separator. The download writes straight to the
                             ' local path that failed to load, and is then loaded again from there.
-                            vobjWC.DownloadFile(cstrTesturl & lblBaseFile.Text, vstrBaseFilePath)
+                            vobjWC.DownloadFile(cstrComposeDataUrl & lblBaseFile.Text, vstrBaseFilePath)
                             picBaseFile.Load(vstrBaseFilePath)
                             vblnBaseNG = False
                         Catch
@@ -99,10 +99,10 @@ Partial Public Class FormMain
                     ' Unlike the base file, a missing sample image never shows a message. When the
                     ' download or reload fails, the picture keeps whatever it showed before the
                     ' load was tried.
-                    If chkFileNGMsg.Checked Then
+                    If chkAutoDownload.Checked Then
                         Me.Enabled = False
                         Try
-                            vobjWC.DownloadFile(cstrTesturl & vstrSampleFile, vstrSampleFilePath)
+                            vobjWC.DownloadFile(cstrComposeDataUrl & vstrSampleFile, vstrSampleFilePath)
                             picSampleFile.Load(vstrSampleFilePath)
                         Catch
                         End Try

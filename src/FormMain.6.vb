@@ -469,7 +469,7 @@ Partial Public Class FormMain
             If mAppsets(3) Is Nothing Then mAppsets(3) = New AppSetting
             mAppsets(3).IniKey = "Filengmsg"
             ' The checkbox is stored as the text "1" or "0", not as True or False.
-            If chkFileNGMsg.Checked Then
+            If chkAutoDownload.Checked Then
                 mAppsets(3).IniData = "1"
             Else
                 mAppsets(3).IniData = "0"

@@ -17,7 +17,7 @@ Partial Class FormMain
         Me.btnSubpH = New System.Windows.Forms.Button
         Me.btnNoplateSundo = New System.Windows.Forms.Button
         Me.btnNoplateFundo = New System.Windows.Forms.Button
-        Me.chkFileNGMsg = New System.Windows.Forms.CheckBox
+        Me.chkAutoDownload = New System.Windows.Forms.CheckBox
         Me.btnUnban3 = New System.Windows.Forms.Button
         Me.btnUnban2 = New System.Windows.Forms.Button
         Me.btnUnban1 = New System.Windows.Forms.Button
@@ -300,7 +300,7 @@ Partial Class FormMain
         Me.SplitContainer1.Panel2.Controls.Add(Me.btnSubpH)
         Me.SplitContainer1.Panel2.Controls.Add(Me.btnNoplateSundo)
         Me.SplitContainer1.Panel2.Controls.Add(Me.btnNoplateFundo)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.chkFileNGMsg)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.chkAutoDownload)
         Me.SplitContainer1.Panel2.Controls.Add(Me.btnUnban3)
         Me.SplitContainer1.Panel2.Controls.Add(Me.btnUnban2)
         Me.SplitContainer1.Panel2.Controls.Add(Me.btnUnban1)
@@ -471,16 +471,16 @@ Partial Class FormMain
         Me.ToolTip.SetToolTip(Me.btnNoplateFundo, "初回を除くドロップ直後の１回だけ有効です(^^")
         Me.btnNoplateFundo.UseVisualStyleBackColor = True
         '
-        'chkFileNGMsg
+        'chkAutoDownload
         '
-        Me.chkFileNGMsg.AutoSize = True
-        Me.chkFileNGMsg.Location = New System.Drawing.Point(5, 611)
-        Me.chkFileNGMsg.Name = "chkFileNGMsg"
-        Me.chkFileNGMsg.Size = New System.Drawing.Size(229, 16)
-        Me.chkFileNGMsg.TabIndex = 92
-        Me.chkFileNGMsg.TabStop = False
-        Me.chkFileNGMsg.Text = "ベースファイルが無い時自動ダウンロードする"
-        Me.chkFileNGMsg.UseVisualStyleBackColor = True
+        Me.chkAutoDownload.AutoSize = True
+        Me.chkAutoDownload.Location = New System.Drawing.Point(5, 611)
+        Me.chkAutoDownload.Name = "chkAutoDownload"
+        Me.chkAutoDownload.Size = New System.Drawing.Size(229, 16)
+        Me.chkAutoDownload.TabIndex = 92
+        Me.chkAutoDownload.TabStop = False
+        Me.chkAutoDownload.Text = "ベースファイルが無い時自動ダウンロードする"
+        Me.chkAutoDownload.UseVisualStyleBackColor = True
         '
         'btnUnban3
         '

@@ -15,7 +15,7 @@ Public Partial Class FormMain
     Friend WithEvents btnSyubetuFuda As System.Windows.Forms.Button
     Friend WithEvents btnGousyaFuda As System.Windows.Forms.Button
     Friend WithEvents MenusFilePreview As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents chkFileNGMsg As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAutoDownload As System.Windows.Forms.CheckBox
     Friend WithEvents btnNoplateFundo As System.Windows.Forms.Button
     Friend WithEvents btnNoplateSundo As System.Windows.Forms.Button
     Friend WithEvents MenusToolGetNewPoint As System.Windows.Forms.ToolStripMenuItem
@@ -61,7 +61,7 @@ Public Partial Class FormMain
     ''' <summary>
     ''' This value ends with a slash, so a file name appended to it needs no separator.
     ''' </summary>
-    Dim cstrTesturl As String = "http://railtexture.example/train_texture/compose_data/"
+    Dim cstrComposeDataUrl As String = "http://railtexture.example/train_texture/compose_data/"
     Dim cstrReadMe As String = "readme.html"
 
     'ヘッドマーク没時の白色透過EF用

@@ -308,17 +308,17 @@ Public Class MainWindowTests
         OnUi(Sub()
                  Dim main = OpenMain()
                  Dim start = main.Location
-                 Assert.True(main.chkFileNGMsg.Checked)
+                 Assert.True(main.chkAutoDownload.Checked)
                  main.mstrSaveDir = AppDir
                  main.Location = New Point(start.X + 40, start.Y + 30)
-                 main.chkFileNGMsg.Checked = False
+                 main.chkAutoDownload.Checked = False
                  main = OpenMain(keepSettings:=True)
                  Dim saved = Xml.Linq.XDocument.Load(Settings)
                  Assert.Equal({"SaveDir", "Top", "Left", "Filengmsg"}, saved.Descendants("キー").Select(Function(k) k.Value))
                  Assert.Equal({AppDir, (start.Y + 30).ToString, (start.X + 40).ToString, "0"}, saved.Descendants("データ").Select(Function(k) k.Value))
                  Assert.Equal(AppDir, main.mstrSaveDir)
                  Assert.Equal(New Point(start.X + 40, start.Y + 30), main.Location)
-                 Assert.False(main.chkFileNGMsg.Checked)
+                 Assert.False(main.chkAutoDownload.Checked)
                  ' A top that is no number leaves the place as designed; a garbled file leaves every default.
                  Answering(Sub() main.Close(), Nothing, DialogResult.OK)
                  saved.Descendants("データ")(1).Value = "top"
@@ -329,7 +329,7 @@ Public Class MainWindowTests
                  Answering(Sub() main.Close(), Nothing, DialogResult.OK)
                  IO.File.WriteAllText(Settings, "<garbled")
                  main = OpenMain(keepSettings:=True)
-                 Assert.Equal({"", start.ToString, "True"}, {main.mstrSaveDir, main.Location.ToString, main.chkFileNGMsg.Checked.ToString})
+                 Assert.Equal({"", start.ToString, "True"}, {main.mstrSaveDir, main.Location.ToString, main.chkAutoDownload.Checked.ToString})
              End Sub)
     End Sub
 End Class

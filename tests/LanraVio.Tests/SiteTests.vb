@@ -51,7 +51,7 @@ Public Class SiteTests
         IO.File.Delete(IO.Path.Combine(BaseDir, "kiha20.png"))
         IO.File.Delete(IO.Path.Combine(BaseDir, "kiha20_tsmp.png"))
         Dim m = OpenMain()
-        m.chkFileNGMsg.Checked = download
+        m.chkAutoDownload.Checked = download
         main = m
         Return Answering(Sub() m.TreeView.SelectedNode = m.TreeView.Nodes(1).Nodes(0), Nothing, DialogResult.OK)
     End Function
