@@ -497,7 +497,6 @@ Partial Public Class FormMain
 
         Dim lbtmFile As Bitmap = Nothing
         Dim lbtmTemp As Bitmap = Nothing
-        Dim larrFile() As String = Nothing
         Dim lintStringX As Integer
         Dim lgrphCanvas As Graphics = Nothing
         Dim larect As Rectangle

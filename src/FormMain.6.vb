@@ -21,7 +21,6 @@ Partial Public Class FormMain
         Dim gr As Graphics = Nothing
         Dim ia As ImageAttributes = Nothing
         Dim rc As New Rectangle
-        Dim saFileList As String() = Nothing
         '変数の定義 END
         Try
             ' Without a base image nothing is composed and the current preview is left as it is.
@@ -446,12 +445,10 @@ Partial Public Class FormMain
     Private Sub subSaveSetting()
         Dim xSer As XmlSerializer
         Dim fs As FileStream
-        Dim lngMaxLen As Integer
         Try
             ' The slots are fixed: 0 SaveDir, 1 Top, 2 Left, 3 Filengmsg. mAppsets must already
             ' have at least four elements. A shorter array throws here and is only reported. Empty
             ' slots are filled with new entries.
-            lngMaxLen = mAppsets.Length
             If mAppsets(0) Is Nothing Then mAppsets(0) = New AppSetting
             mAppsets(0).IniKey = "SaveDir"
             mAppsets(0).IniData = mstrSaveDir

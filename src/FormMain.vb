@@ -29,7 +29,6 @@ Public Partial Class FormMain
     ''' </summary>
     Friend madoDset As DataSet
     Friend madoTbl As DataTable
-    Friend madoView As DataView
     Friend madoGouView As DataView
     Friend madoCarView As DataView
     Friend madoPartsView As DataView

@@ -54,7 +54,6 @@ Public Class FormSubp
 #Region "フォーム本体処理・初期化"
     Private Sub FormSubp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim pNode As TreeNode = Nothing
-        Dim pChilledNode As TreeNode = Nothing
         'ロード時処理
         Try
             Me.SuspendLayout()
@@ -65,9 +64,6 @@ Public Class FormSubp
             ToolsMsg.Text = "データ読み込み中です。しばらくお待ちください。"
 
             'ツリービュー編集開始
-            pNode = Nothing
-            pChilledNode = Nothing
-
             'ソート型をスライドショー順にする
             FormMain.madoSubPartsView.Sort = "subpartno ASC"
             For idx As Integer = 0 To FormMain.madoSubPartsView.Count - 1
@@ -104,8 +100,6 @@ Public Class FormSubp
         Dim strSplit() As String = Nothing
         Dim bmpTemp As Bitmap = Nothing
         Dim grfTemp As Graphics = Nothing
-        Dim imgTemp As Imaging.ImageAttributes = Nothing
-        Dim lrect As New Rectangle
 
         Dim idx As Integer
         Try
@@ -242,11 +236,6 @@ Public Class FormSubp
                 grfTemp.Dispose()
                 grfTemp = Nothing
             End If
-            If imgTemp Is Nothing Then
-            Else
-                imgTemp.Dispose()
-                imgTemp = Nothing
-            End If
             If bmpTemp Is Nothing Then
             Else
                 bmpTemp.Dispose()
@@ -302,7 +291,6 @@ Public Class FormSubp
         Try
             'イベントが発生したコントロールを取得
             control = CType(sender, Label)
-            Dim strMtcFile As String = Nothing
 
             'ドロップされたファイル名を取得
             fileDrops = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
@@ -455,13 +443,11 @@ CRT_FIN:
 
 #Region "操作関連"
     Private Sub subImageCrt()
-        Dim strSplit() As String
         Dim bmpTemp As New Bitmap(mSizeX, mSizeY)
         Dim grfTemp As Graphics = Nothing
         Dim imgTemp As Imaging.ImageAttributes = Nothing
         Dim lrect As New Rectangle
 
-        strSplit = Nothing
         Try
             ' Without a base or without any digit image, the preview and FormMain.mOldBanBitmap
             ' stay unchanged.
