@@ -142,14 +142,14 @@ Partial Public Class FormMain
                     vaItem = madoPartsView(vintPos)("houkoumaku").ToString.Split(":"c)
                     numHoukouMakuX.Value = CInt(vaItem(0))
                     ' The tooltips show the raw text of each field, not the converted value.
-                    ToolTip.SetToolTip(numHoukouMakuX, vaItem(0).ToString)
+                    ToolTip.SetToolTip(numHoukouMakuX, vaItem(0))
                     numHoukouMakuY.Value = CInt(vaItem(1))
                     numHoukouMakuW.Value = CInt(vaItem(2))
                     numHoukouMakuH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numHoukouMakuX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numHoukouMakuY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numHoukouMakuW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numHoukouMakuH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numHoukouMakuX, vaItem(0))
+                    ToolTip.SetToolTip(numHoukouMakuY, vaItem(1))
+                    ToolTip.SetToolTip(numHoukouMakuW, vaItem(2))
+                    ToolTip.SetToolTip(numHoukouMakuH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("方向幕の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -165,10 +165,10 @@ Partial Public Class FormMain
                     numSyubetuFudaY.Value = CInt(vaItem(1))
                     numSyubetuFudaW.Value = CInt(vaItem(2))
                     numSyubetuFudaH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numSyubetuFudaX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numSyubetuFudaY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numSyubetuFudaW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numSyubetuFudaH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numSyubetuFudaX, vaItem(0))
+                    ToolTip.SetToolTip(numSyubetuFudaY, vaItem(1))
+                    ToolTip.SetToolTip(numSyubetuFudaW, vaItem(2))
+                    ToolTip.SetToolTip(numSyubetuFudaH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("種別札の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -184,10 +184,10 @@ Partial Public Class FormMain
                     numGousyaFudaY.Value = CInt(vaItem(1))
                     numGousyaFudaW.Value = CInt(vaItem(2))
                     numGousyaFudaH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numGousyaFudaX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numGousyaFudaY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numGousyaFudaW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numGousyaFudaH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numGousyaFudaX, vaItem(0))
+                    ToolTip.SetToolTip(numGousyaFudaY, vaItem(1))
+                    ToolTip.SetToolTip(numGousyaFudaW, vaItem(2))
+                    ToolTip.SetToolTip(numGousyaFudaH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("号車札の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -203,10 +203,10 @@ Partial Public Class FormMain
                     numHeadMarkY.Value = CInt(vaItem(1))
                     numHeadMarkW.Value = CInt(vaItem(2))
                     numHeadMarkH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numHeadMarkX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numHeadMarkY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numHeadMarkW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numHeadMarkH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numHeadMarkX, vaItem(0))
+                    ToolTip.SetToolTip(numHeadMarkY, vaItem(1))
+                    ToolTip.SetToolTip(numHeadMarkW, vaItem(2))
+                    ToolTip.SetToolTip(numHeadMarkH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾍｯﾄﾞﾏｰｸの座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -222,10 +222,10 @@ Partial Public Class FormMain
                     numMakerPlateY.Value = CInt(vaItem(1))
                     numMakerPlateW.Value = CInt(vaItem(2))
                     numMakerPlateH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numMakerPlateX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numMakerPlateY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numMakerPlateW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numMakerPlateH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numMakerPlateX, vaItem(0))
+                    ToolTip.SetToolTip(numMakerPlateY, vaItem(1))
+                    ToolTip.SetToolTip(numMakerPlateW, vaItem(2))
+                    ToolTip.SetToolTip(numMakerPlateH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾒｰｶｰﾌﾟﾚｰﾄの座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -241,10 +241,10 @@ Partial Public Class FormMain
                     numKumeiFudaY.Value = CInt(vaItem(1))
                     numKumeiFudaW.Value = CInt(vaItem(2))
                     numKumeiFudaH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numKumeiFudaX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numKumeiFudaY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numKumeiFudaW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numKumeiFudaH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numKumeiFudaX, vaItem(0))
+                    ToolTip.SetToolTip(numKumeiFudaY, vaItem(1))
+                    ToolTip.SetToolTip(numKumeiFudaW, vaItem(2))
+                    ToolTip.SetToolTip(numKumeiFudaH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("区名札の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -260,10 +260,10 @@ Partial Public Class FormMain
                     numSyahyoY.Value = CInt(vaItem(1))
                     numSyahyoW.Value = CInt(vaItem(2))
                     numSyahyoH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numSyahyoX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numSyahyoY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numSyahyoW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numSyahyoH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numSyahyoX, vaItem(0))
+                    ToolTip.SetToolTip(numSyahyoY, vaItem(1))
+                    ToolTip.SetToolTip(numSyahyoW, vaItem(2))
+                    ToolTip.SetToolTip(numSyahyoH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("車票の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -279,10 +279,10 @@ Partial Public Class FormMain
                     numIkisakiMakuY.Value = CInt(vaItem(1))
                     numIkisakiMakuW.Value = CInt(vaItem(2))
                     numIkisakiMakuH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numIkisakiMakuX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numIkisakiMakuY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numIkisakiMakuW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numIkisakiMakuH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numIkisakiMakuX, vaItem(0))
+                    ToolTip.SetToolTip(numIkisakiMakuY, vaItem(1))
+                    ToolTip.SetToolTip(numIkisakiMakuW, vaItem(2))
+                    ToolTip.SetToolTip(numIkisakiMakuH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("行先幕の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -298,10 +298,10 @@ Partial Public Class FormMain
                     numUnban1Y.Value = CInt(vaItem(1))
                     numUnban1W.Value = CInt(vaItem(2))
                     numUnban1H.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numUnban1X, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numUnban1Y, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numUnban1W, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numUnban1H, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numUnban1X, vaItem(0))
+                    ToolTip.SetToolTip(numUnban1Y, vaItem(1))
+                    ToolTip.SetToolTip(numUnban1W, vaItem(2))
+                    ToolTip.SetToolTip(numUnban1H, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("運行番号１の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -317,10 +317,10 @@ Partial Public Class FormMain
                     numUnban2Y.Value = CInt(vaItem(1))
                     numUnban2W.Value = CInt(vaItem(2))
                     numUnban2H.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numUnban2X, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numUnban2Y, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numUnban2W, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numUnban2H, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numUnban2X, vaItem(0))
+                    ToolTip.SetToolTip(numUnban2Y, vaItem(1))
+                    ToolTip.SetToolTip(numUnban2W, vaItem(2))
+                    ToolTip.SetToolTip(numUnban2H, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("運行番号２の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -336,10 +336,10 @@ Partial Public Class FormMain
                     numUnban3Y.Value = CInt(vaItem(1))
                     numUnban3W.Value = CInt(vaItem(2))
                     numUnban3H.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numUnban3X, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numUnban3Y, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numUnban3W, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numUnban3H, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numUnban3X, vaItem(0))
+                    ToolTip.SetToolTip(numUnban3Y, vaItem(1))
+                    ToolTip.SetToolTip(numUnban3W, vaItem(2))
+                    ToolTip.SetToolTip(numUnban3H, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("運行番号３の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -362,10 +362,10 @@ Partial Public Class FormMain
                     numNoplateFY.Value = CInt(vaItem(1))
                     numNoplateFW.Value = CInt(vaItem(2))
                     numNoplateFH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numNoplateFX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numNoplateFY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numNoplateFW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numNoplateFH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numNoplateFX, vaItem(0))
+                    ToolTip.SetToolTip(numNoplateFY, vaItem(1))
+                    ToolTip.SetToolTip(numNoplateFW, vaItem(2))
+                    ToolTip.SetToolTip(numNoplateFH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾅﾝﾊﾞｰﾌﾟﾚｰﾄ(ﾌﾛﾝﾄ)の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -381,10 +381,10 @@ Partial Public Class FormMain
                     numNoplateFbaseY.Value = CInt(vaItem(1))
                     numNoplateFbaseW.Value = CInt(vaItem(2))
                     numNoplateFbaseH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numNoplateFbaseX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numNoplateFbaseY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numNoplateFbaseW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numNoplateFbaseH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numNoplateFbaseX, vaItem(0))
+                    ToolTip.SetToolTip(numNoplateFbaseY, vaItem(1))
+                    ToolTip.SetToolTip(numNoplateFbaseW, vaItem(2))
+                    ToolTip.SetToolTip(numNoplateFbaseH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾅﾝﾊﾞｰﾌﾟﾚｰﾄﾍﾞｰｽ(ﾌﾛﾝﾄ)の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -407,10 +407,10 @@ Partial Public Class FormMain
                     numNoplateSY.Value = CInt(vaItem(1))
                     numNoplateSW.Value = CInt(vaItem(2))
                     numNoplateSH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numNoplateSX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numNoplateSY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numNoplateSW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numNoplateSH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numNoplateSX, vaItem(0))
+                    ToolTip.SetToolTip(numNoplateSY, vaItem(1))
+                    ToolTip.SetToolTip(numNoplateSW, vaItem(2))
+                    ToolTip.SetToolTip(numNoplateSH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾅﾝﾊﾞｰﾌﾟﾚｰﾄ(ｻｲﾄﾞ)の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
@@ -426,10 +426,10 @@ Partial Public Class FormMain
                     numNoplateSbaseY.Value = CInt(vaItem(1))
                     numNoplateSbaseW.Value = CInt(vaItem(2))
                     numNoplateSbaseH.Value = CInt(vaItem(3))
-                    ToolTip.SetToolTip(numNoplateSbaseX, vaItem(0).ToString)
-                    ToolTip.SetToolTip(numNoplateSbaseY, vaItem(1).ToString)
-                    ToolTip.SetToolTip(numNoplateSbaseW, vaItem(2).ToString)
-                    ToolTip.SetToolTip(numNoplateSbaseH, vaItem(3).ToString)
+                    ToolTip.SetToolTip(numNoplateSbaseX, vaItem(0))
+                    ToolTip.SetToolTip(numNoplateSbaseY, vaItem(1))
+                    ToolTip.SetToolTip(numNoplateSbaseW, vaItem(2))
+                    ToolTip.SetToolTip(numNoplateSbaseH, vaItem(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾅﾝﾊﾞｰﾌﾟﾚｰﾄﾍﾞｰｽ(ｻｲﾄﾞ)の座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
